@@ -184,7 +184,7 @@ Public Class Form2
                                                      "ID Process", _
                                                      instance, _
                                                      True)
-                    If CInt(cntr.RawValue) = pid Then
+                    If CInt(cntr.RawValue) = pid OrElse instance.StartsWith(pid & "/") Then
                         Return instance
                     End If
                 End Using
