@@ -2,6 +2,33 @@
 
 Public Class Form2Tests
 
+    ' Pumps the message loop, so that the form's own timers tick, until done or the time is up.
+    Private Shared Sub PumpUntil(done As Func(Of Boolean), milliseconds As Integer)
+        Dim watch = Stopwatch.StartNew()
+        While Not done() AndAlso watch.ElapsedMilliseconds < milliseconds
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
+    ' The test's own window, below Form2, in one colour but for the three given pixels.
+    Private Shared Function ShowWindow(title As String, back As Color, pixels As Dictionary(Of Point, Color)) As Form
+        Dim picture As New Bitmap(300, 250)
+        Using g = Graphics.FromImage(picture)
+            g.Clear(back)
+        End Using
+        For Each pixel In pixels
+            picture.SetPixel(pixel.Key.X, pixel.Key.Y, pixel.Value)
+        Next
+        Dim window As New Form With {.Text = title, .FormBorderStyle = FormBorderStyle.None,
+            .StartPosition = FormStartPosition.Manual, .Bounds = New Rectangle(100, 600, 300, 250),
+            .BackgroundImage = picture}
+        window.Show()
+        Cursor.Position = New Point(250, 725)
+        PumpUntil(Function() False, 300)
+        Return window
+    End Function
+
     <Fact>
     Public Sub StartOpensForm2WithItsParts()
         Using form As New Form2()
@@ -10,6 +37,38 @@ Public Class Form2Tests
             Assert.Equal("TTeessTT", form.Text)
             Assert.Equal(Global.TelveZo.My.Resources._192.Size, form.PictureBox3.Image.Size)
             Assert.True(form.Timer1.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WatchLogsThePixelsOfTheOverwatchWindowInFront()
+        Dim colours = New Color() {Color.FromArgb(200, 20, 20), Color.FromArgb(20, 20, 220), Color.FromArgb(250, 250, 0)}
+        Using form As New Form2()
+            form.Show()
+            Using game = ShowWindow("Overwatch", Color.FromArgb(10, 200, 30), New Dictionary(Of Point, Color) From {
+                    {New Point(60, 60), colours(0)}, {New Point(131, 155), colours(1)}, {New Point(80, 40), colours(2)}})
+                PumpUntil(Function() form.ListBox1.Items.Count >= 3, 5000)
+            End Using
+            Dim labels = {form.Label1, form.Label2, form.Label9}
+            For i = 0 To 2
+                Assert.Equal("Pixel " & (i + 1) & " : " & colours(i).ToString, labels(i).Text)
+                Assert.StartsWith("Pixel " & (i + 1) & " = " & colours(i).ToString & " at ", CStr(form.ListBox1.Items(i)))
+            Next
+            Assert.False(form.Label3.Visible)
+            Assert.Equal(New Size(300, 250), form.PictureBox1.Image.Size)
+            Assert.Same(form.PictureBox1.Image, form.PictureBox2.BackgroundImage)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub WatchWaitsWhileAnotherWindowIsInFront()
+        Using form As New Form2()
+            form.Show()
+            form.Label3.Hide()
+            Cursor.Position = form.PointToScreen(New Point(300, 200))
+            PumpUntil(Function() form.Label3.Visible, 3000)
+            Assert.True(form.Label3.Visible)
+            Assert.Empty(form.ListBox1.Items)
         End Using
     End Sub
 End Class
