@@ -248,7 +248,7 @@ Public Class Form2
         Dim bounds As New Rectangle(0, 0, 1, 1)
 
         Dim bmp As New Bitmap(bounds.Width, bounds.Height, _
-                              System.Drawing.Imaging.PixelFormat.Format64bppPArgb)
+                              System.Drawing.Imaging.PixelFormat.Format32bppArgb)
 
         Using g As Graphics = Graphics.FromImage(bmp)
             g.CopyFromScreen(Cursor.Position, Point.Empty, bounds.Size)

@@ -71,4 +71,36 @@ Public Class Form2Tests
             Assert.Empty(form.ListBox1.Items)
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ClickOnTheMirrorLogsTheColourUnderThePointerAndTheCell()
+        Using form As New Form2()
+            form.Show()
+            Using window = ShowWindow("Colour", Color.FromArgb(30, 140, 210), New Dictionary(Of Point, Color))
+                GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
+                    .Invoke(form.PictureBox2, {New MouseEventArgs(MouseButtons.Left, 1, 70, 100, 0)})
+            End Using
+            Assert.Equal({"Clicked " & Color.FromArgb(30, 140, 210).GetHashCode, "Clicked X: 9, Y: 13"},
+                         form.ListBox1.Items.Cast(Of String)())
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StatsShowMemoryAndTheCpuCounterEachSecond()
+        Using form As New Form2()
+            form.Show()
+            PumpUntil(Function() form.Label5.Text.StartsWith("🖥️ CPU Usage "), 3000)
+            Assert.Matches("^⚙️ Mem Usage \d+([.,]\d+)? K$", form.Label6.Text)
+            Assert.Matches("^🔋  Paged Memory \d+([.,]\d+)? K$", form.Label7.Text)
+            Assert.Matches("^🖥️ CPU Usage [\d.,]{1,3}%$", form.Label5.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TruncateCutsOnlyValuesLongerThanTheLength()
+        Using form As New Form2()
+            Assert.Equal("12.", form.Truncate("12.345", 3))
+            Assert.Equal("7", form.Truncate("7", 3))
+        End Using
+    End Sub
 End Class
