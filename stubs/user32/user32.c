@@ -3,7 +3,6 @@
 #include <stdint.h>
 #include <string.h>
 #include <X11/Xlib.h>
-#include <X11/Xutil.h>
 
 static Display *display(void)
 {
