@@ -27,29 +27,29 @@ Public Class Form2
 
     Public Class ThreadCPUusageWatcher
 
-        Private threadID As Int16
+        Private threadID As Integer
         Private WatcherRunning As Boolean = False
         Private th1 As Threading.Thread
         Private Percentage As Long
 
         Public Sub New()
-            threadID = CType(AppDomain.GetCurrentThreadId(), Int16)
+            threadID = AppDomain.GetCurrentThreadId()
         End Sub
 
-        Public Sub New(ByVal NativeThreadID As Int16)
+        Public Sub New(ByVal NativeThreadID As Integer)
             threadID = NativeThreadID
         End Sub
 
-        Private Function GetCurrentNativeThreadID() As Int16
-            Dim CurThreadID As Int16 = CType(AppDomain.GetCurrentThreadId(), Int16)
+        Private Function GetCurrentNativeThreadID() As Integer
+            Dim CurThreadID As Integer = AppDomain.GetCurrentThreadId()
             Return CurThreadID
         End Function
 
-        Public Property NativeThreadID() As Int16
+        Public Property NativeThreadID() As Integer
             Get
-                Return GetCurrentNativeThreadID()
+                Return threadID
             End Get
-            Set(ByVal value As Int16)
+            Set(ByVal value As Integer)
                 threadID = value
             End Set
         End Property
@@ -199,7 +199,8 @@ Public Class Form2
     Public Sub ScreenCopy()
         Dim test1 As New ScreenCapturer
 
-        Using bmp = test1.Capture(True)
+        ' The capture shown until now is disposed once replaced.
+        Using bmp = test1.Capture(True), shown = PictureBox1.Image
             PictureBox1.Image = test1.Capture(True)
         End Using
     End Sub
@@ -247,14 +248,15 @@ Public Class Form2
     Public Function ColorIntensity() As String
         Dim bounds As New Rectangle(0, 0, 1, 1)
 
-        Dim bmp As New Bitmap(bounds.Width, bounds.Height, _
+        Using bmp As New Bitmap(bounds.Width, bounds.Height, _
                               System.Drawing.Imaging.PixelFormat.Format32bppArgb)
 
-        Using g As Graphics = Graphics.FromImage(bmp)
-            g.CopyFromScreen(Cursor.Position, Point.Empty, bounds.Size)
-        End Using
+            Using g As Graphics = Graphics.FromImage(bmp)
+                g.CopyFromScreen(Cursor.Position, Point.Empty, bounds.Size)
+            End Using
 
-        Return bmp.GetPixel(0, 0).GetHashCode.ToString
+            Return bmp.GetPixel(0, 0).GetHashCode.ToString
+        End Using
 
     End Function
 
@@ -353,27 +355,28 @@ Public Class Form2
 #Region "Lol"
 
     Public Function FindImage(ImageString As String) As Boolean
-        Dim MyBitmap As New Bitmap(620, 334)
-        Dim MyGraphics As Graphics = Graphics.FromImage(MyBitmap)
-        Dim dc As IntPtr = MyGraphics.GetHdc
-        MyGraphics.ReleaseHdc()
-        Dim Background As Bitmap = PictureBox1.Image
-        MyBitmap.Save("Print.bmp")
+        Using MyBitmap As New Bitmap(620, 334), MyGraphics As Graphics = Graphics.FromImage(MyBitmap)
+            Dim dc As IntPtr = MyGraphics.GetHdc
+            MyGraphics.ReleaseHdc()
+            MyGraphics.CopyFromScreen(Point.Empty, Point.Empty, MyBitmap.Size)
+            Dim Background As Bitmap = PictureBox1.Image
+            MyBitmap.Save("Print.bmp")
 
-        Dim X As Integer = 0
-        Dim Y As Integer
+            Dim X As Integer = 0
+            Dim Y As Integer
 
-        For X = 0 To (MyBitmap.Width - 1)
-            For Y = 0 To (MyBitmap.Height - 1) Step 1
+            For X = 0 To (MyBitmap.Width - 1)
+                For Y = 0 To (MyBitmap.Height - 1) Step 1
 
-                'locates probable matching pixels
-                If ((MyBitmap.GetPixel(X, Y)) = (Background.GetPixel(0, 0))) Then
-                    'checks if area matches image
+                    'locates probable matching pixels
+                    If ((MyBitmap.GetPixel(X, Y)) = (Background.GetPixel(0, 0))) Then
+                        'checks if area matches image
 
-                    If Compare(X, Y, MyBitmap, Background) Then Return True
-                End If
+                        If Compare(X, Y, MyBitmap, Background) Then Return True
+                    End If
+                Next
             Next
-        Next
+        End Using
     End Function
 
     Public Function Compare(X As Long, Y As Long, pixel As Bitmap, pixela As Bitmap) As Boolean
@@ -385,14 +388,14 @@ Public Class Form2
         Dim bTotalMatch As Boolean
         Dim bPix As Boolean
 
-        For iY = Y To (Y + pixela.Width - 2)
-            For iX = X To (X + pixela.Height - 2)
+        For iY = Y To (Y + pixela.Height - 1)
+            For iX = X To (X + pixela.Width - 2)
 
-                If (bX >= (pixela.Height - 1)) Then
+                If (bX >= (pixela.Width - 1)) Then
                     bX = 0
                     bY = bY + 1
 
-                ElseIf bY >= (pixela.Width - 1) Then
+                ElseIf bY >= (pixela.Height - 1) Then
                     bTotalMatch = True
                     bPixelMismatch = True
 
@@ -406,7 +409,7 @@ Public Class Form2
                 OverPixel = pixel.GetPixel(iX, iY)
                 BackPixel = pixela.GetPixel(bX, bY)
                 bX = bX + 1
-                bPix = OverPixel.R = BackPixel.R And OverPixel.G = BackPixel.G And OverPixel.B = BackPixel.B
+                bPix = Err.Number = 0 And OverPixel.R = BackPixel.R And OverPixel.G = BackPixel.G And OverPixel.B = BackPixel.B
 
                 If bPix = False Then
                     bPixelMismatch = True

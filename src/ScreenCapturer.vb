@@ -37,6 +37,8 @@ Friend Class ScreenCapturer
 			Dim lpr As Rect = New Rect()
 			GetWindowRect(handle, lpr)
 			screenRect = New Rectangle(lpr.Left, lpr.Top, lpr.Right - lpr.Left, lpr.Bottom - lpr.Top)
+			' No window in front (GetWindowRect leaves lpr at zero): the whole primary screen, as above.
+			If screenRect.IsEmpty Then screenRect = Screen.GetBounds(Point.Empty)
 			' Pointer offset from the window's top-left corner. It is negative when the pointer
 			' lies left of or above the window. Example: window at (100,50), pointer at (130,70)
 			' gives (30,20).
@@ -47,11 +49,16 @@ Friend Class ScreenCapturer
 		Dim bmp As New Bitmap(screenRect.Width, screenRect.Height)
 
 		'create a graphics (so that we can copy the rectangle to the bitmap)
-		Using g As Graphics = Graphics.FromImage(bmp)
+		Try
+			Using g As Graphics = Graphics.FromImage(bmp)
 
-			'copy the rectangle
-			g.CopyFromScreen(New Point(screenRect.Left, screenRect.Top), Point.Empty, screenRect.Size)
-		End Using
+				'copy the rectangle
+				g.CopyFromScreen(New Point(screenRect.Left, screenRect.Top), Point.Empty, screenRect.Size)
+			End Using
+		Catch
+			bmp.Dispose()
+			Throw
+		End Try
 
 		'return the bitmap
 		Return bmp

@@ -48,6 +48,9 @@ Public Class Form2Tests
             Using game = ShowWindow("Overwatch", Color.FromArgb(10, 200, 30), New Dictionary(Of Point, Color) From {
                     {New Point(60, 60), colours(0)}, {New Point(131, 155), colours(1)}, {New Point(80, 40), colours(2)}})
                 PumpUntil(Function() form.ListBox1.Items.Count >= 3, 5000)
+                Dim first = form.PictureBox1.Image
+                PumpUntil(Function() form.ListBox1.Items.Count >= 6, 5000)
+                Assert.Throws(Of ArgumentException)(Function() first.Width)
             End Using
             Dim labels = {form.Label1, form.Label2, form.Label9}
             For i = 0 To 2
@@ -58,6 +61,16 @@ Public Class Form2Tests
             Assert.Equal(New Size(300, 250), form.PictureBox1.Image.Size)
             Assert.Same(form.PictureBox1.Image, form.PictureBox2.BackgroundImage)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub CaptureWithNoWindowInFrontTakesTheWholeScreen()
+        Cursor.Position = New Point(1500, 950)
+        Dim capturer As New ScreenCapturer()
+        Using picture = capturer.Capture(True)
+            Assert.Equal(Screen.PrimaryScreen.Bounds.Size, picture.Size)
+        End Using
+        Assert.Equal(Cursor.Position, capturer.CursorPosition)
     End Sub
 
     <Fact>
