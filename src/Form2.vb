@@ -33,7 +33,7 @@ Public Class Form2
         Private Percentage As Long
 
         Public Sub New()
-            threadID = AppDomain.GetCurrentThreadId()
+            threadID = GetCurrentNativeThreadID()
         End Sub
 
         Public Sub New(ByVal NativeThreadID As Integer)
