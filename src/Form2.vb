@@ -41,8 +41,7 @@ Public Class Form2
         End Sub
 
         Private Function GetCurrentNativeThreadID() As Integer
-            Dim CurThreadID As Integer = AppDomain.GetCurrentThreadId()
-            Return CurThreadID
+            Return AppDomain.GetCurrentThreadId()
         End Function
 
         Public Property NativeThreadID() As Integer
@@ -77,13 +76,13 @@ Public Class Form2
         End Sub
 
         Private Sub StartWatcher()
-            Dim threadIndex As Int16 = -1
+            Dim threadIndex As Integer = -1
             Dim prevTime As Double
             Dim curTime As Double
             Dim threadcoll As Diagnostics.ProcessThreadCollection = _
                 Process.GetCurrentProcess.Threads
 
-            For i As Int16 = 0 To CType(threadcoll.Count - 1, Int16)
+            For i As Integer = 0 To threadcoll.Count - 1
 
                 If threadcoll.Item(i).Id = threadID Then
                     threadIndex = i
@@ -200,13 +199,12 @@ Public Class Form2
         Dim test1 As New ScreenCapturer
 
         ' The capture shown until now is disposed once replaced.
-        Using bmp = test1.Capture(True), shown = PictureBox1.Image
+        Using shown = PictureBox1.Image
             PictureBox1.Image = test1.Capture(True)
         End Using
     End Sub
     Public Sub ScreenCopy2()
-        Dim bmp As Bitmap = PictureBox1.Image
-        PictureBox2.BackgroundImage = bmp
+        PictureBox2.BackgroundImage = PictureBox1.Image
     End Sub
 
 
@@ -220,13 +218,10 @@ Public Class Form2
 
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
-        WindowTitle = GetCaptionOfActiveWindow().ToString
+        WindowTitle = GetCaptionOfActiveWindow()
         If WindowTitle = "Overwatch" Then
             Label3.Hide()
             ScreenCopy()
-
-            Dim screeny As Bitmap = PictureBox1.Image
-
 
             Label1.Text = "Pixel 1 : " & GetColor(PictureBox1, 60, 60).ToString
             Label2.Text = "Pixel 2 : " & GetColor2(PictureBox1, 131, 155).ToString
