@@ -196,11 +196,11 @@ Public Class Form2
     End Function
 
     Public Sub ScreenCopy()
-        Dim test1 As New ScreenCapturer
+        Dim capturer As New ScreenCapturer
 
         ' The capture shown until now is disposed once replaced.
         Using shown = PictureBox1.Image
-            PictureBox1.Image = test1.Capture(True)
+            PictureBox1.Image = capturer.Capture(True)
         End Using
     End Sub
     Public Sub ScreenCopy2()
@@ -374,7 +374,7 @@ Public Class Form2
         End Using
     End Function
 
-    Public Function Compare(X As Long, Y As Long, pixel As Bitmap, pixela As Bitmap) As Boolean
+    Public Function Compare(X As Long, Y As Long, screenshot As Bitmap, background As Bitmap) As Boolean
         Dim bX As Long
         Dim bY As Long
         Dim iX As Long = X
@@ -383,14 +383,14 @@ Public Class Form2
         Dim bTotalMatch As Boolean
         Dim bPix As Boolean
 
-        For iY = Y To (Y + pixela.Height - 1)
-            For iX = X To (X + pixela.Width - 2)
+        For iY = Y To (Y + background.Height - 1)
+            For iX = X To (X + background.Width - 2)
 
-                If (bX >= (pixela.Width - 1)) Then
+                If (bX >= (background.Width - 1)) Then
                     bX = 0
                     bY = bY + 1
 
-                ElseIf bY >= (pixela.Height - 1) Then
+                ElseIf bY >= (background.Height - 1) Then
                     bTotalMatch = True
                     bPixelMismatch = True
 
@@ -401,8 +401,8 @@ Public Class Form2
                 Dim OverPixel As Color
                 Dim BackPixel As Color
 
-                OverPixel = pixel.GetPixel(iX, iY)
-                BackPixel = pixela.GetPixel(bX, bY)
+                OverPixel = screenshot.GetPixel(iX, iY)
+                BackPixel = background.GetPixel(bX, bY)
                 bX = bX + 1
                 bPix = Err.Number = 0 And OverPixel.R = BackPixel.R And OverPixel.G = BackPixel.G And OverPixel.B = BackPixel.B
 
